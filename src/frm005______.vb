@@ -76,7 +76,6 @@ Public Class frm005_系統資料夾
         ' Must be set before DataSource, or the grid adds a column for each public property of
         ' EverySpecialDirectory beside the two designer columns.
         Me.DataGridView1.AutoGenerateColumns = False
-        DataGridView1.DataSource = AllSpecialDirectory
 
         ' These names must match public properties of EverySpecialDirectory; otherwise the column
         ' stays blank.
@@ -87,6 +86,7 @@ Public Class frm005_系統資料夾
 
         DataGridView1.Columns(1).DataPropertyName = "SpecialDirectoryPath"
         DataGridView1.Columns(1).AutoSizeMode = DataGridViewAutoSizeColumnMode.AllCells
+        DataGridView1.DataSource = AllSpecialDirectory
 
 
     End Sub

@@ -81,7 +81,7 @@ Public Class frm007_連線網際網路診斷
             Dim MyIP As String = GetIPaddress()
             ' This depends on the exact text GetIPaddress returns when it fails. If that message
             ' changes, this check stops catching the failure.
-            If MyIP = "無法取得IP" Then
+            If MyIP = "無法取得IP，" Then
                 Me.Label3.Text = "失敗"
                 .Items.Add("取得本機 IP失敗。")
 
