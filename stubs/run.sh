@@ -6,9 +6,9 @@
 #        stubs/run.sh COMMAND...   runs COMMAND there instead
 set -e
 here=$(cd "$(dirname "$0")" && pwd)
-dotnet build -v q -nologo "$here/SqlServerStub/SqlServerStub.vbproj" > /dev/null
+dotnet build -v q -nologo "$here/SqlServerStub/SqlServerStub.vbproj"
 if [ $# -eq 0 ]; then
-  dotnet build -v q -nologo "$here/../src/NetWork.vbproj" > /dev/null
+  dotnet build -v q -nologo "$here/../src/NetWork.vbproj"
   set -- mono "$here/../src/bin/Debug/net48/NetWork.exe"
   [ -n "${DISPLAY:-}" ] || set -- xvfb-run -a "$@"
 fi
