@@ -16,5 +16,6 @@ bash "$here/lan.sh" up
 source "$here/realm.sh" up
 ip netns exec nw-host mono "$here/SqlServerStub/bin/Debug/net48/SqlServerStub.exe" 14330 SQLEXPRESS > /dev/null &
 stub=$!
+for i in $(seq 50); do ip netns exec nw-host bash -c "echo > /dev/tcp/127.0.0.1/14330" 2> /dev/null && break; sleep 0.2; done
 trap 'kill $stub 2>/dev/null; bash "$here/realm.sh" down; bash "$here/lan.sh" down' EXIT
 ip netns exec nw-host "$@"
