@@ -79,7 +79,7 @@ Public Class Frm007Tests
         Dim lines As List(Of String) = Items(form)
         Dim eth0 As Integer = lines.IndexOf("網卡: eth0")
         Assert.That(lines.Where(Function(l) l.StartsWith("網卡: ")).Count(), [Is].EqualTo(Net.NetworkInformation.NetworkInterface.GetAllNetworkInterfaces().Length))
-        Assert.That(lines.Skip(eth0).Where(Function(l) l.StartsWith("   DNS Server") OrElse l.StartsWith("   閘道")).Select(Function(l) l.Split(":"c).Last().Trim()), _
+        Assert.That(lines.Skip(eth0 + 1).TakeWhile(Function(l) l <> "").Where(Function(l) l.StartsWith("   DNS Server") OrElse l.StartsWith("   閘道")).Select(Function(l) l.Split(":"c).Last().Trim()), _
             [Is].EqualTo({DnsServer, Router}))
     End Sub
 End Class
