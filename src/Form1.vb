@@ -36,17 +36,19 @@ Public Class frm網路診斷程式
             If BooOK Then
                 Label4.Text = "測試中"
                 System.Windows.Forms.Application.DoEvents()
-                ' The entered number is passed as the ping timeout in milliseconds; the default
-                ' "10200" waits up to 10.2 s and an empty box gives 0. Val reads only up to the
-                ' first non-number, so "10.5.3" becomes 10.5, which CInt rounds to 10. A value too
-                ' large for Integer throws and ends in the Catch.
-                If My.Computer.Network.Ping(TextBox1.Text, CInt(Val(TextBox2.Text))) Then
+                ' The entered number is the TCP port to connect to. Val reads only up to the
+                ' first non-number, so "10.5.3" becomes 10.5, which CInt rounds to 10. A port out
+                ' of range throws and ends in the Catch; a refused or unreachable port fails.
+                Try
+                    Using client As New System.Net.Sockets.TcpClient
+                        client.Connect(TextBox1.Text, CInt(Val(TextBox2.Text)))
+                    End Using
                     BooOK = True
                     Label4.Text = "OK"
-                Else
+                Catch ex As System.Net.Sockets.SocketException
                     BooOK = False
                     Label4.Text = "失敗"
-                End If
+                End Try
             End If
             Cursor.Current = Cursors.Default
             If BooOK Then

@@ -38,7 +38,7 @@ Public Class frm006_SQL連線測試
                 Label2.Text = "失敗"
                 ListBox1.Items.Add("本機網路測試失敗，請確認您本機網路有啟動。")
                 ListBox1.Items.Add("測試結束。")
-                GoTo L1
+                Exit Sub
             End If
         Catch ex As Exception
             Cursor.Current = Cursors.Default

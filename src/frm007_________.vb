@@ -326,7 +326,7 @@ Public Class frm007_連線網際網路診斷
             If dnsServers.Count > 0 Then
                 ListBox1.Items.Add(adapter.Description)
                 For Each dns As IPAddress In dnsServers
-                    ListBox1.Items.Add("  DNS Servers ............................. : {0} )" + dns.ToString())
+                    ListBox1.Items.Add("  DNS Servers ............................. : " + dns.ToString())
                 Next
             End If
         Next 'adapter

@@ -10,9 +10,9 @@ Module M001_網路診斷
             Dim IsUseInternet As Boolean = False
             Application.DoEvents()
             If My.Computer.Network.IsAvailable Then
-                Return True
+                測試本機網路 = True
             Else
-                Return False
+                測試本機網路 = False
             End If
         Catch ex As Exception
             Message = ex.Message

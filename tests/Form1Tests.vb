@@ -1,17 +1,27 @@
 Public Class Form1Tests
     Inherits UiTest
 
-    Private Function Diagnose(ByVal target As String, ByRef form As frm網路診斷程式) As List(Of String)
+    Private Function Diagnose(ByVal target As String, ByRef form As frm網路診斷程式, Optional ByVal port As String = "10200") As List(Of String)
+        CloseForms()
         form = OpenTool(Of frm網路診斷程式)("Button1")
         Find(Of TextBox)(form, "TextBox1").Text = target
+        Find(Of TextBox)(form, "TextBox2").Text = port
         Return Click(form, "Button1")
     End Function
 
-    <Test> Public Sub TargetThatAnswersPassesAllThreeSteps()
+    <Test> Public Sub OpenPortPassesAllThreeStepsAndAClosedPortFails()
         Dim form As frm網路診斷程式 = Nothing
-        Dim messages As List(Of String) = Diagnose(Neighbour, form)
+        Dim listener As New Net.Sockets.TcpListener(Net.IPAddress.Loopback, 0)
+        listener.Start()
+        Dim port As String = CStr(CType(listener.LocalEndpoint, Net.IPEndPoint).Port)
+        Dim messages As List(Of String) = Diagnose("127.0.0.1", form, port)
         Assert.That({"Label5", "Label3", "Label4"}.Select(Function(n) Find(Of Label)(form, n).Text), [Is].All.EqualTo("OK"))
         Assert.That(messages, [Is].EqualTo({"測試成功，連線正常"}))
+
+        listener.Stop()
+        messages = Diagnose("127.0.0.1", form, port)
+        Assert.That({"Label5", "Label3", "Label4"}.Select(Function(n) Find(Of Label)(form, n).Text), [Is].EqualTo({"OK", "OK", "失敗"}))
+        Assert.That(messages.Single(), Does.StartWith("連線測試失敗"))
     End Sub
 
     <Test> Public Sub SilentTargetFailsAndSkipsThePortStep()
@@ -29,7 +39,7 @@ Public Class Form1Tests
         Assert.That(messages.Single(), [Is].Not.Empty.And.Not.EqualTo("測試成功，連線正常").And.Not.StartWith("連線測試失敗"))
     End Sub
 
-    <Test> Public Sub TimeoutBoxTakesDigitsAndRefusesALetter()
+    <Test> Public Sub PortBoxTakesDigitsAndRefusesALetter()
         Dim form As frm網路診斷程式 = OpenTool(Of frm網路診斷程式)("Button1")
         Dim box As TextBox = Find(Of TextBox)(form, "TextBox2")
         Dim onKeyPress As Reflection.MethodInfo = GetType(Control).GetMethod("OnKeyPress", _
