@@ -7,7 +7,6 @@ Module M001_網路診斷
         Cursor.Current = Cursors.WaitCursor
         Try
             Message = ""
-            Dim IsUseInternet As Boolean = False
             Application.DoEvents()
             If My.Computer.Network.IsAvailable Then
                 測試本機網路 = True

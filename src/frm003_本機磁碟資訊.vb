@@ -1,5 +1,4 @@
 Imports System.IO
-Imports System.Text
 
 Public Class frm003_本機磁碟資訊
 

@@ -1,4 +1,3 @@
-Imports Microsoft.VisualBasic.FileIO
 Public Class frm005_系統資料夾
 
     '特殊資料夾資料型態

@@ -7,7 +7,6 @@ Public Class frm006_SQL連線測試
     ''' </summary>
     Private Sub btnConnect_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles btnConnect.Click
         Dim builder As SqlConnectionStringBuilder
-        Dim ds As New DataSet
         Dim host As String = ""
 
         If txt_SQLServer.Text.Trim = "" Then
@@ -50,7 +49,6 @@ Public Class frm006_SQL連線測試
             Exit Sub
         End Try
 
-L1:
         Application.DoEvents()
 
         ListBox1.Items.Add("...")
@@ -58,7 +56,7 @@ L1:
         ListBox1.SelectedIndex = ListBox1.Items.Count - 1
         Application.DoEvents()
         Try
-            Dim u, i As Integer
+            Dim i As Integer
             Dim str1 As String
 
             ' Worked example: "sqlhost.example\SQLEXPRESS" gives host "SQLHOST.EXAMPLE", and

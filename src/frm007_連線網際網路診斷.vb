@@ -1,7 +1,4 @@
 Imports System.Net
-Imports System.Net.Sockets
-Imports Microsoft.Win32
-Imports System.Math
 Imports System.Net.NetworkInformation
 
 
@@ -12,11 +9,7 @@ Public Class frm007_連線網際網路診斷
         Dim SuccessColor As Color = Color.FromArgb(0, 192, 0)
         Dim FailColor As Color = Color.FromArgb(192, 64, 0)
 
-        Dim MyDS As New DataSet
-        Dim MyCon As Odbc.OdbcConnection
-
         Dim TmpMsg As String = ""
-        Dim SQLstr As String = ""
 
         ' Reset every stage panel to the designer color so nothing from the previous run is left
         ' showing.
