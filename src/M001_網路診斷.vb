@@ -70,26 +70,23 @@ Module M001_網路診斷
                 .Items.Add("   DNS Enabled ............................. : " & properties.IsDnsEnabled)
                 .Items.Add("   Dynamically configured DNS .............. : " & properties.IsDynamicDnsEnabled)
 
-                Dim ipProperties As System.Net.NetworkInformation.IPInterfaceProperties = adapter.GetIPProperties
-
-                Dim addresses As System.Net.NetworkInformation.IPAddressCollection = ipProperties.DhcpServerAddresses
+                Dim addresses As System.Net.NetworkInformation.IPAddressCollection = properties.DhcpServerAddresses
                 ' Adapters without DHCP servers add no lines here.
                 For Each ip As System.Net.IPAddress In addresses
                     .Items.Add("   DHCPAddress ................................. : " & ip.ToString())
                 Next
-                Dim dnsAddresses As System.Net.NetworkInformation.IPAddressCollection = ipProperties.DnsAddresses
+                Dim dnsAddresses As System.Net.NetworkInformation.IPAddressCollection = properties.DnsAddresses
                 If dnsAddresses.Count > 0 Then
                     For Each dns As System.Net.IPAddress In dnsAddresses
                         listbox1.Items.Add("   DNS Server ................................. : " & dns.ToString())
                     Next
                 End If
 
-                Dim gateways As System.Net.NetworkInformation.GatewayIPAddressInformationCollection = ipProperties.GatewayAddresses
+                Dim gateways As System.Net.NetworkInformation.GatewayIPAddressInformationCollection = properties.GatewayAddresses
                 If gateways.Count > 0 Then
                     For Each gateway As System.Net.NetworkInformation.GatewayIPAddressInformation In gateways
                         listbox1.Items.Add("   閘道:................................. : " & gateway.Address.ToString())
                     Next
-                    Console.WriteLine()
                 End If
             Next
 

@@ -23,17 +23,13 @@ Public Class frm006_SQL連線測試
         Try
             Label3.Text = ""
             Label4.Text = ""
-
-            Dim IsOK As Boolean = False
             ' The checked radio button marks the step in progress.
             RadioButton1.Checked = True
             Application.DoEvents()
             If My.Computer.Network.IsAvailable Then
                 Label2.Text = "OK"
-                IsOK = True
                 ListBox1.Items.Add("本機網路測試成功")
             Else
-                IsOK = False
                 Label2.Text = "失敗"
                 ListBox1.Items.Add("本機網路測試失敗，請確認您本機網路有啟動。")
                 ListBox1.Items.Add("測試結束。")
