@@ -27,7 +27,7 @@ Public Class frm007_連線網際網路診斷
             .Items.Add("1. 測試本機 127.0.0.1 ...")
             ' Panel1 stays in the failure color until all three local checks (steps 1–3) pass.
             ' Only step 3's success turns it green.
-            Panel1.BackColor = Color.FromArgb(192, 64, 0)
+            Panel1.BackColor = FailColor
             ' Selecting the last item scrolls the list so the newest line is visible.
             .SelectedIndex = .Items.Count - 1
             ' Let the new list item, radio button and panel color repaint before the next test
@@ -44,7 +44,7 @@ Public Class frm007_連線網際網路診斷
                 Me.Label2.Text = "OK"
                 .Items.Add("本機 127.0.0.1 測試成功")
             Else
-                Panel1.BackColor = Color.FromArgb(192, 64, 0)
+                Panel1.BackColor = FailColor
 
                 Me.Label2.Text = "失敗"
                 .Items.Add("本機 127.0.0.1 測試失敗")
