@@ -40,11 +40,11 @@ Module M001_網路診斷
     End Function
 
     Public Function GetIPaddress() As String
-        Dim hostname As System.Net.IPHostEntry
+        Dim hostEntry As System.Net.IPHostEntry
         Dim myIPs() As System.Net.IPAddress
         Try
-            hostname = System.Net.Dns.GetHostEntry(System.Environment.MachineName)
-            myIPs = hostname.AddressList
+            hostEntry = System.Net.Dns.GetHostEntry(System.Environment.MachineName)
+            myIPs = hostEntry.AddressList
             ' Returns the first resolved address of this machine's name, whatever its family. An
             ' empty list throws here, giving a message box and the fallback text.
             Return myIPs(0).ToString

@@ -53,21 +53,21 @@ Public Class frm006_SQL連線測試
         Application.DoEvents()
         Try
             Dim i As Integer
-            Dim str1 As String
+            Dim serverName As String
 
             ' Worked example: "sqlhost.example\SQLEXPRESS" gives host "SQLHOST.EXAMPLE", and
             ' "tcp:db01,1433" gives "DB01". A doubled backslash is reduced to one first, so
             ' splitting on the first "\" still works.
-            str1 = Replace(txt_SQLServer.Text, "\\", "\")
-            str1 = Replace(UCase(str1), "TCP:", "")
+            serverName = Replace(txt_SQLServer.Text, "\\", "\")
+            serverName = Replace(UCase(serverName), "TCP:", "")
 
             ' The ping needs only the machine name, so anything from the first backslash on (the
             ' instance name) is dropped.
-            i = InStr(str1, "\")
+            i = InStr(serverName, "\")
             If i > 0 Then
-                host = Microsoft.VisualBasic.Left(str1, i - 1)
+                host = Microsoft.VisualBasic.Left(serverName, i - 1)
             Else
-                host = str1.Trim
+                host = serverName.Trim
             End If
 
 
